@@ -24,10 +24,10 @@ Module basORCA_Raiin_Bunseki
         '*****************************************************
         'INIファイル編集
 
-        Dim ZeroSub As New System.Text.StringBuilder
+        Dim sbBuffer As New System.Text.StringBuilder
 
         'バッファ設定
-        ZeroSub.Capacity = 256
+        sbBuffer.Capacity = 256
         Dim strAppPath As String = Get_AppPath2()          '環境設定ファイル
         ' Adds the separator only when it is missing, so "C:\App" and "C:\App\" both yield
         ' "C:\App\" plus the exe name plus ".ini".
@@ -36,19 +36,19 @@ Module basORCA_Raiin_Bunseki
 
         ' One buffer serves every read, and each call overwrites it. Values are cut to 255
         ' characters by the 256 capacity.
-        fl = GetPrivateProfileString("Option", "TimeGozen", "12:00", ZeroSub, ZeroSub.Capacity, strIniPath)
-        strTimeGozen = ZeroSub.ToString
+        fl = GetPrivateProfileString("Option", "TimeGozen", "12:00", sbBuffer, sbBuffer.Capacity, strIniPath)
+        strTimeGozen = sbBuffer.ToString
 
-        fl = GetPrivateProfileString("Option", "TimeGogo", "18:00", ZeroSub, ZeroSub.Capacity, strIniPath)
-        strTimeGogo = ZeroSub.ToString
+        fl = GetPrivateProfileString("Option", "TimeGogo", "18:00", sbBuffer, sbBuffer.Capacity, strIniPath)
+        strTimeGogo = sbBuffer.ToString
 
-        fl = GetPrivateProfileString("Option", "TaisyoData", "1", ZeroSub, ZeroSub.Capacity, strIniPath)
+        fl = GetPrivateProfileString("Option", "TaisyoData", "1", sbBuffer, sbBuffer.Capacity, strIniPath)
         ' The default applies only when the key is absent. A key present with an empty or
         ' non-numeric value makes Integer.Parse throw.
-        intTaisyoData = Integer.Parse(ZeroSub.ToString)
+        intTaisyoData = Integer.Parse(sbBuffer.ToString)
 
-        fl = GetPrivateProfileString("Option", "DayMatome", "0", ZeroSub, ZeroSub.Capacity, strIniPath)
-        intDayMatome = Integer.Parse(ZeroSub.ToString)
+        fl = GetPrivateProfileString("Option", "DayMatome", "0", sbBuffer, sbBuffer.Capacity, strIniPath)
+        intDayMatome = Integer.Parse(sbBuffer.ToString)
         Return ret_num
 
     End Function
